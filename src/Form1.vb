@@ -30,21 +30,22 @@ Public Class Form1
                 ' writable.
                 IO.File.AppendAllText(Application.StartupPath & "\" & "temp.bat", text)
                 Dim Proc As New Process
-                Dim argus As String = ""
+                Dim argus As String = "/c """ & Application.StartupPath & "\" & "temp.bat"""
                 With Proc.StartInfo
-                    .FileName = "cmd.exe "
+                    .FileName = "cmd.exe"
+                    .Arguments = argus
                     .Verb = "runas"
                     .UseShellExecute = True
                 End With
-                ' Starting the .bat path goes through its shell association and returns without
-                ' waiting for the script.
-                Process.Start(Application.StartupPath + "\" & "temp.bat")
+                ' cmd.exe runs the script, and the batch file is deleted only once it has exited.
+                Proc.Start()
+                Proc.WaitForExit()
                 If IO.File.Exists(Application.StartupPath + "\" & "temp.bat") Then
                     IO.File.Delete(Application.StartupPath + "\" & "temp.bat")
                 End If
+                lblstatus.Text = "Finished Rebuilding"
+                MsgBox("Finished Rebuilding! Please restart your computer for changes to take affect!")
             End If
-            lblstatus.Text = "Finished Rebuilding"
-            MsgBox("Finished Rebuilding! Please restart your computer for changes to take affect!")
         ElseIf chkicon.Checked = True Then
             Dim result As Integer = MsgBox("All open File Explorer windows will be closed! Do you want to continue?", MsgBoxStyle.YesNo)
             If result = DialogResult.Yes Then
@@ -64,19 +65,21 @@ Public Class Form1
                 End Using
                 IO.File.AppendAllText(Application.StartupPath & "\" & "temp.bat", text)
                 Dim Proc As New Process
-                Dim argus As String = ""
+                Dim argus As String = "/c """ & Application.StartupPath & "\" & "temp.bat"""
                 With Proc.StartInfo
-                    .FileName = "cmd.exe "
+                    .FileName = "cmd.exe"
+                    .Arguments = argus
                     .Verb = "runas"
                     .UseShellExecute = True
                 End With
-                Process.Start(Application.StartupPath + "\" & "temp.bat")
+                Proc.Start()
+                Proc.WaitForExit()
                 If IO.File.Exists(Application.StartupPath + "\" & "temp.bat") Then
                     IO.File.Delete(Application.StartupPath + "\" & "temp.bat")
                 End If
+                lblstatus.Text = "Finished Rebuilding"
+                MsgBox("Finished Rebuilding! Please restart your computer for changes to take affect!")
             End If
-            lblstatus.Text = "Finished Rebuilding"
-            MsgBox("Finished Rebuilding! Please restart your computer for changes to take affect!")
         ElseIf chkthumb.Checked = True Then
             For Each p As Process In Process.GetProcessesByName("explorer")
                 Try
@@ -94,13 +97,15 @@ Public Class Form1
             End Using
             IO.File.AppendAllText(Application.StartupPath & "\" & "temp.bat", text)
             Dim Proc As New Process
-            Dim argus As String = ""
+            Dim argus As String = "/c """ & Application.StartupPath & "\" & "temp.bat"""
             With Proc.StartInfo
-                .FileName = "cmd.exe "
+                .FileName = "cmd.exe"
+                .Arguments = argus
                 .Verb = "runas"
                 .UseShellExecute = True
             End With
-            Process.Start(Application.StartupPath + "\" & "temp.bat")
+            Proc.Start()
+            Proc.WaitForExit()
             If IO.File.Exists(Application.StartupPath + "\" & "temp.bat") Then
                 IO.File.Delete(Application.StartupPath + "\" & "temp.bat")
             End If
