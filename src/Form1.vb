@@ -28,7 +28,7 @@ Public Class Form1
                 End Using
                 ' The batch file is written to the application folder, so that folder must be
                 ' writable.
-                IO.File.AppendAllText(Application.StartupPath & "\" & "temp.bat", text)
+                IO.File.WriteAllText(Application.StartupPath & "\" & "temp.bat", text)
                 Dim Proc As New Process
                 Dim argus As String = "/c """ & Application.StartupPath & "\" & "temp.bat"""
                 With Proc.StartInfo
@@ -63,7 +63,7 @@ Public Class Form1
                 Using s = New IO.StreamReader(assem.GetManifestResourceStream("Icon_Cache_Rebuilder.icon.txt"))
                     text = s.ReadToEnd()
                 End Using
-                IO.File.AppendAllText(Application.StartupPath & "\" & "temp.bat", text)
+                IO.File.WriteAllText(Application.StartupPath & "\" & "temp.bat", text)
                 Dim Proc As New Process
                 Dim argus As String = "/c """ & Application.StartupPath & "\" & "temp.bat"""
                 With Proc.StartInfo
@@ -81,6 +81,8 @@ Public Class Form1
                 MsgBox("Finished Rebuilding! Please restart your computer for changes to take affect!")
             End If
         ElseIf chkthumb.Checked = True Then
+            Dim result As Integer = MsgBox("All open File Explorer windows will be closed! Do you want to continue?", MsgBoxStyle.YesNo)
+            If result <> DialogResult.Yes Then Exit Sub
             For Each p As Process In Process.GetProcessesByName("explorer")
                 Try
                     p.Kill()
@@ -95,7 +97,7 @@ Public Class Form1
             Using s = New IO.StreamReader(assem.GetManifestResourceStream("Icon_Cache_Rebuilder.thumbnail.txt"))
                 text = s.ReadToEnd()
             End Using
-            IO.File.AppendAllText(Application.StartupPath & "\" & "temp.bat", text)
+            IO.File.WriteAllText(Application.StartupPath & "\" & "temp.bat", text)
             Dim Proc As New Process
             Dim argus As String = "/c """ & Application.StartupPath & "\" & "temp.bat"""
             With Proc.StartInfo

@@ -76,8 +76,8 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ThumbnailRebuildAsksNothingAndRunsTheThumbnailScript()
-        Assert.Equal(1, Rebuild(False, True, DialogResult.No))
+    Public Sub ThumbnailRebuildRunsTheThumbnailScript()
+        Assert.Equal(2, Rebuild(False, True, DialogResult.Yes))
         Dim ran = IO.File.ReadAllText(log)
         Assert.Contains("thumbcache_*.db", ran)
         Assert.DoesNotContain("iconcache_", ran)
